@@ -12,7 +12,7 @@ Public Module Module1
 	''' <summary>
 	''' Blocks the calling thread; on the UI thread the form stops responding meanwhile.
 	''' </summary>
-	Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+	Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 	''' <summary>
 	''' Entry points are bound by export ordinal, not by name, so each "#n" must match the DLL's
 	''' export table; the VB names can change freely.

@@ -28,7 +28,7 @@ int Gfilesave(int address, unsigned char mode, char **filename) {
 	fputs(reply[address] ? reply[address] : "", file);
 	return fclose(file);
 }
-void Sleep(long milliseconds) { usleep(milliseconds * 1000); }
+void Sleep(int milliseconds) { usleep(milliseconds * 1000u); }
 unsigned short GetAsyncKeyState(int vKey) {
 	struct pollfd input = {0, POLLIN};
 	unsigned char key;
