@@ -5,10 +5,10 @@ Public Module Module1
 	'==============================================================
 	'キーボード入力用
 	'==============================================================
+	Declare Function GetAsyncKeyState Lib "user32.dll" (ByVal vKey As Integer) As UShort
 	'==============================================================
 	'ディレイ用
 	'==============================================================
-	Declare Function GetAsyncKeyState Lib "user32.dll" (ByVal vKey As Integer) As UShort
 	''' <summary>
 	''' Blocks the calling thread; on the UI thread the form stops responding meanwhile.
 	''' </summary>
